@@ -1,0 +1,546 @@
+Option Strict On
+Option Explicit On 
+Imports System.Drawing.Imaging
+Public Class MRMain
+
+    Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+
+    Dim Game_OBJ As System.Drawing.Graphics
+    ''' <summary>
+    ''' Indices 0 to 15 cover the largest 15x15 board. Values are 0 for empty, 1 for player 1 and 2
+    ''' for player 2 or the computer.
+    ''' </summary>
+    Private GridX(15, 15) As Integer
+    Dim MaxX, MaxY As Integer
+    Dim Turn As Integer
+    Dim Computer As Boolean
+    Dim xfre As Integer
+    Private Sub M_Game_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_Exit.Click
+        Application.Exit()
+    End Sub
+    Dim whostart As Boolean
+    ''' <summary>
+    ''' A result of -1 is treated as activated, 0 as expired, and any other value is shown as days
+    ''' left when b1 is True. An expired, unactivated trial exits the application and returns False.
+    ''' </summary>
+    Public Function Input_BoxX(ByVal b1 As Boolean) As Boolean
+        If MRLib.Input_Boox() = 0 Then
+            MsgBox("Shareware period expired!!!!", MsgBoxStyle.Critical, "CALVINEX Square!!!")
+            Dim frm1 As New MRLib_Frm
+            frm1.ShowDialog()
+            If MRLib.Input_Boox() <> -1 Then
+                Application.Exit()
+                Return (False)
+            End If
+        Else
+            If MRLib.Input_Boox() <> -1 Then
+                If b1 Then
+                    MsgBox("Shareware version, you have " & MRLib.Input_Boox() & " days left!!!!", MsgBoxStyle.Information, "CALVINEX Square")
+                End If
+            End If
+        End If
+        Return (True)
+    End Function
+
+    Private Sub M_Help_License_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Help_License.Click
+        If MRLib.Input_Boox() = -1 Then
+            MsgBox("Software activated!!")
+        Else
+            Dim frm1 As New MRLib_Frm
+            frm1.ShowDialog()
+            Input_BoxX(True)
+        End If
+    End Sub
+    Private Sub M_Help_Manual_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Help_Manual.Click
+        Dim frm1 As New Frm_Help
+        frm1.ShowDialog()
+    End Sub
+
+    Private Sub MRMain_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+        Draw_Grid(-1, -1, False)
+    End Sub
+
+
+    Private Sub MRMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        If Input_BoxX(True) = False Then
+            Exit Sub
+        End If
+        whostart = False
+        MaxX = 7
+        MaxY = 7
+
+        ' One extra row of height holds the header. For example, 7x7 gives a 280x320 bitmap.
+        Pic_Game.Image = New Bitmap(MaxX * 40, (MaxY + 1) * 40)
+
+        Game_OBJ = System.Drawing.Graphics.FromImage(Pic_Game.Image)
+        Game_OBJ.Clear(System.Drawing.Color.White)
+        Turn = 0
+        xfre = 0
+        Reset_Grid()
+        Draw_Grid(-1, -1, False)
+
+    End Sub
+
+
+    Public Sub Restart_Game(ByVal valx As Integer)
+        ' A confirmation is asked only once a game has been chosen. Afterwards Turn is 0, so a new
+        ' 1-player or 2-player game must be picked.
+        If Turn <> 0 Then
+            If MessageBox.Show("Attention the game will restart!!!!, Continue?", "CALVINEX Gameof4", MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1) = Windows.Forms.DialogResult.No Then
+                Exit Sub
+            End If
+        End If
+        MaxX = valx
+        MaxY = valx
+
+        Pic_Game.Image = New Bitmap(MaxX * 40, (MaxY + 1) * 40)
+
+        Game_OBJ = System.Drawing.Graphics.FromImage(Pic_Game.Image)
+        Game_OBJ.Clear(System.Drawing.Color.White)
+        Turn = 0
+        xfre = 0
+        Reset_Grid()
+        Draw_Grid(-1, -1, False)
+    End Sub
+
+    Public Sub Reset_Grid()
+        ' Repeats the trial check without the days-left message on every reset.
+        Input_BoxX(False)
+        Dim x1, y1 As Integer
+        ' Relies on MaxX = MaxY, which MRMain_Load and Restart_Game always set.
+        For y1 = 0 To MaxX - 1
+            For x1 = 0 To MaxY - 1
+                GridX(x1, y1) = 0
+            Next x1
+        Next y1
+    End Sub
+
+    ''' <summary>
+    ''' Redraws the board bitmap. A valx or valy of -1 means every column or row; any other value
+    ''' limits the redraw to that single column or row.
+    ''' </summary>
+    Public Sub Draw_Grid(ByVal valx As Integer, ByVal valy As Integer, ByVal Arrow1 As Boolean)
+        Dim x1, y1 As Integer
+        Dim x2, xx As Integer
+        Dim xp, yp As Integer
+
+        Dim Image_At As New ImageAttributes
+
+        ' White becomes transparent for the overlays drawn with Image_At, so only the sprite's
+        ' non-white pixels land on the board.
+        Image_At.SetColorKey(Color.White, Color.White)
+        If (valx <> -1) Then
+            x1 = CInt(valx)
+            x2 = CInt(valx)
+        Else
+            x1 = 0
+            x2 = CInt(MaxX - 1)
+        End If
+
+        If (valy <> -1) Then
+            y1 = CInt(valy)
+            xx = CInt(valy)
+        Else
+            y1 = 0
+            xx = CInt(MaxY - 1)
+        End If
+        ' Turn 0 means no game has been chosen yet, so the start picture is shown instead of the
+        ' board.
+        If Turn <> 0 Then
+            p_start.Visible = False
+            Pic_Game.Visible = True
+            ' The top 40-pixel strip is the header for the player labels, the turn frame and the
+            ' drop arrow. Board rows are drawn below it, at (yp + 1) * 40.
+            Game_OBJ.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.White), 0, 0, Pic_Game.Image.Width, 40)
+            ' Source rows in p_player: y 0 is the player 1 label, y 20 the player 2 label and y 40
+            ' the computer label, each 80x20.
+            Game_OBJ.DrawImage(p_player.Image, New Rectangle(0, 0, 80, 20), 0, 0, 80, 20, GraphicsUnit.Pixel, Image_At)
+            If Computer Then
+                Game_OBJ.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 40, 80, 20, GraphicsUnit.Pixel, Image_At)
+            Else
+                Game_OBJ.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 20, 80, 20, GraphicsUnit.Pixel, Image_At)
+            End If
+            If Turn = 1 Then
+                Game_OBJ.DrawRectangle(New Pen(Color.Red, 3), 0, 0, 79, 19)
+            End If
+            If Turn = 2 Then
+                Game_OBJ.DrawRectangle(New Pen(Color.Red, 3), Pic_Game.Image.Width - 80, 0, 79, 19)
+            End If
+            ' xfre is the column of the last drop. Turn has already been advanced when Arrow1 is
+            ' True, so the arrow is chosen by the player to move next.
+            If Arrow1 = True Then
+                If Turn = 2 Then
+                    Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xfre * 40, 0, 40, 40), 124, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
+                End If
+                If Turn = 1 Then
+                    Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xfre * 40, 0, 40, 40), 165, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
+                End If
+            End If
+            For yp = y1 To xx
+                For xp = x1 To x2
+                    Select Case GridX(xp, yp)
+                        Case 0
+                            Game_OBJ.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.White), xp * 40, (yp + 1) * 40, 40, 40)
+                        Case 1
+                            Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(1, 0), GraphicsUnit.Pixel)
+                        Case 2
+                            Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(2, 0), GraphicsUnit.Pixel)
+                    End Select
+                    ' The sprite cell at source (0,0) is laid over every square, with white keyed
+                    ' out.
+                    Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), 0, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
+                Next xp
+            Next yp
+        Else
+            p_start.Visible = True
+            Pic_Game.Visible = False
+        End If
+        Pic_Game.Invalidate()
+    End Sub
+
+    ''' <summary>
+    ''' Sprite cells sit on a 41-pixel pitch (40 plus a 1-pixel gap). For example, Sprite_ret(2, 0)
+    ''' gives (82, 0, 40, 40).
+    ''' </summary>
+    Function Sprite_ret(ByVal x1 As Integer, ByVal y1 As Integer) As System.Drawing.Rectangle
+        Sprite_ret = New Rectangle(x1 * 41, y1 * 41, 40, 40)
+    End Function
+
+
+    Private Sub Pic_Game_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_Game.MouseDown
+        If Turn > 0 And Turn < 3 Then
+            Dim xx As Integer
+            Call check_Win()
+
+            ' In one-player games player 2 is the computer. Clicks during its turn are ignored and
+            ' the timer plays instead.
+            If Computer And Turn = 2 Then
+                Exit Sub
+            End If
+
+            ' The image is stretched to the control, so the column comes from the control width.
+            ' With width 230 and MaxX 7, a click at x 100 gives Int(100 / 32.86) = column 3.
+            xx = CInt(Int(e.X / (Pic_Game.Width / MaxX)))
+            ' Row 0 is the top row, so a filled top cell means the column is full and the click
+            ' does nothing.
+            If (GridX(xx, 0)) = 0 Then
+                Dim xq As Integer
+                Dim xec As Integer = 0
+                ' Empty cells run down from the top, so the last empty row found is the lowest
+                ' free cell, where the piece lands.
+                For xq = 0 To MaxY - 1
+                    If (GridX(xx, xq)) = 0 Then
+                        xec = xq
+                    End If
+                Next xq
+                xfre = xx
+                GridX(xx, xec) = Turn
+                ' Turn goes 1 to 2, and 2 to 3, which wraps back to 1.
+                Turn = Turn + 1
+                If Turn = 3 Then
+                    Turn = 1
+                End If
+                Call Draw_Grid(-1, -1, True)
+            End If
+            Call check_Win()
+        End If
+    End Sub
+
+    Private Sub Tim_computer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tim_computer.Tick
+        Call check_Win()
+        If Computer And Turn = 2 Then
+            Dim retx1 As Integer
+            Dim listx As Double
+            Dim listy As Double
+            listx = Pic_Game.Image.Width / MaxX
+            listy = Pic_Game.Image.Height / MaxY
+
+            If (listx < listy) Then
+                listy = listx
+            End If
+            If (listy < listx) Then
+                listx = listy
+            End If
+
+            ' Priority: complete a computer four, block a player 1 four, extend a computer three,
+            ' otherwise pick a random column.
+            If Check_futurewins(2, 4) <> -1 Then
+                retx1 = Check_futurewins(2, 4)
+            Else
+                If (Check_futurewins(1, 4) <> -1) Then
+                    retx1 = Check_futurewins(1, 4)
+                Else
+                    If (Check_futurewins(2, 3) <> -1) Then
+                        retx1 = Check_futurewins(2, 3)
+                    Else
+                        ' CInt rounds, so the random column falls in 0 to MaxX - 1.
+                        retx1 = CInt(Rnd() * (MaxX - 1))
+                    End If
+                End If
+            End If
+
+            Dim Xx2 As Integer = CInt(retx1 * listx)
+            ' If the chosen column is full, Turn stays 2 and the next tick chooses again.
+            If (GridX(retx1, 0)) = 0 Then
+                Dim xq As Integer
+                Dim xec As Integer = 0
+
+                For xq = 0 To MaxY - 1
+                    If (GridX(retx1, xq)) = 0 Then
+                        xec = xq
+                    End If
+                Next xq
+                xfre = retx1
+                GridX(retx1, xec) = 2
+                Turn = 1
+                Call Draw_Grid(-1, -1, True)
+            End If
+            Call check_Win()
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Off-board cells return -1, which never equals 0, 1 or 2, so a line that crosses the edge
+    ''' never counts.
+    ''' </summary>
+    Public Function GetGV(ByVal x1 As Integer, ByVal y1 As Integer) As Integer
+        If x1 < 0 Or x1 > MaxX - 1 Then
+            Return (-1)
+        End If
+        If y1 < 0 Or y1 > MaxY - 1 Then
+            Return (-1)
+        End If
+
+        Return (GridX(x1, y1))
+    End Function
+
+    Private Sub M_Game_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_1Player.Click
+
+        ' whostart alternates who opens. The first new game after load starts with Turn 2.
+        If whostart Then
+            Turn = 1
+            whostart = False
+        Else
+            whostart = True
+            Turn = 2
+        End If
+
+        Computer = True
+        Reset_Grid()
+        Draw_Grid(-1, -1, False)
+    End Sub
+    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_2Players.Click
+
+        If whostart Then
+            Turn = 1
+            whostart = False
+        Else
+            whostart = True
+            Turn = 2
+        End If
+
+        Computer = False
+        Reset_Grid()
+        Draw_Grid(-1, -1, False)
+    End Sub
+    ''' <summary>
+    ''' Returns the column that completes a line of max1 cells for player o1, or -1 if none is
+    ''' found. Each cell is tried as the start of a line in four directions. max1 must be at most 4,
+    ''' because the check loop indexes the five-slot arrays up to max1.
+    ''' </summary>
+    Public Function Check_futurewins(ByVal o1 As Integer, ByVal max1 As Integer) As Integer
+        Dim x1, x2, Bco, Bco2 As Integer
+        Dim Aco(4) As Integer
+        Dim Aco2(4) As Integer
+        Dim xco(4) As Integer
+        Dim Yco(4) As Integer
+        Check_futurewins = -1
+        For x1 = 0 To MaxX - 1
+            For x2 = 0 To MaxY - 1
+                For Bco = 0 To 4
+                    Aco(Bco) = 0
+                    Aco2(Bco) = 0
+                    xco(Bco) = -1
+                    Yco(Bco) = -1
+                Next Bco
+                ' Direction slots: 0 runs right, 1 runs up (y decreasing), 2 runs up-right and 3
+                ' runs up-left.
+                For Bco = 0 To max1 - 1
+                    If GetGV(x1 + Bco, x2) = o1 Then
+                        Aco(0) = Aco(0) + 1
+                    End If
+                    If GetGV(x1, x2 - Bco) = o1 Then
+                        Aco(1) = Aco(1) + 1
+                    End If
+                    If GetGV(x1 + Bco, x2 - Bco) = o1 Then
+                        Aco(2) = Aco(2) + 1
+                    End If
+                    If GetGV(x1 - Bco, x2 - Bco) = o1 Then
+                        Aco(3) = Aco(3) + 1
+                    End If
+
+                    If GetGV(x1 + Bco, x2) = 0 Then
+                        Aco2(0) = Aco2(0) + 1
+                        xco(0) = CInt(x1 + Bco)
+                        ' Yco keeps what lies below the last empty cell: a piece, or -1 below the
+                        ' bottom row. A 0 means a dropped piece would fall past that cell.
+                        Yco(0) = CInt(GetGV(x1 + Bco, x2 + 1))
+                    End If
+                    If GetGV(x1, x2 - Bco) = 0 Then
+                        Aco2(1) = Aco2(1) + 1
+                        xco(1) = CInt(x1)
+                        Yco(1) = CInt(GetGV(x1, x2 - Bco + 1))
+                    End If
+
+                    If GetGV(x1 + Bco, x2 - Bco) = 0 Then
+                        Aco2(2) = Aco2(2) + 1
+                        xco(2) = CInt(x1 + Bco)
+                        Yco(2) = CInt(GetGV(x1 + Bco, x2 - Bco + 1))
+                    End If
+                    If GetGV(x1 - Bco, x2 - Bco) = 0 Then
+                        Aco2(3) = Aco2(3) + 1
+                        xco(3) = CInt(x1 - Bco)
+                        Yco(3) = CInt(GetGV(x1 - Bco, x2 - Bco + 1))
+                    End If
+                Next Bco
+                For Bco = 0 To max1
+                    ' Example with max1 4: three o1 pieces and one empty cell that has support
+                    ' below it, so dropping into xco makes four.
+                    If Aco(Bco) = max1 - 1 And Aco2(Bco) = 1 And Yco(Bco) <> 0 Then
+                        Return (xco(Bco))
+                    End If
+                Next Bco
+            Next x2
+        Next x1
+    End Function
+
+    ''' <summary>
+    ''' Turn 5 marks a finished game, which stops clicks, the timer and further checks. Player 1 is
+    ''' scanned before player 2, and the first line found decides the winner.
+    ''' </summary>
+    Public Sub check_Win()
+        If Turn > 0 And Turn < 3 Then
+            Dim x1, x2, xb, xa As Integer
+            Dim xxx As Integer
+
+            xxx = -1
+            x1 = 0
+            For x2 = 1 To 2
+                For xb = 0 To MaxX - 1
+                    For xa = 0 To MaxY - 1
+                        x1 = x1 + 1
+                        xxx = WinPlace(xb, xa, x2)
+                        If xxx <> -1 Then
+                            Exit For
+                        End If
+                    Next
+                    If xxx <> -1 Then
+                        Exit For
+                    End If
+                Next xb
+                If xxx <> -1 Then
+                    Exit For
+                End If
+            Next x2
+            If xxx <> -1 Then
+                Turn = 5
+                If Computer Then
+                    If xxx = 1 Then
+                        Call Draw_Grid(-1, -1, False)
+                        MsgBox(" You Win!!!!")
+                    Else
+                        Call Draw_Grid(-1, -1, False)
+                        MsgBox(" The computer wins!!!!")
+                    End If
+                Else
+                    If xxx = 1 Then
+                        Call Draw_Grid(-1, -1, False)
+                        MsgBox("Player 1 wins!!!!")
+                    Else
+                        Call Draw_Grid(-1, -1, False)
+                        MsgBox("Player 2 wins!!!!")
+                    End If
+                End If
+            Else
+                x1 = 0
+                For xb = 0 To MaxX - 1
+                    For xa = 0 To MaxY - 1
+                        If (GridX(xb, xa) = 0) Then
+                            x1 = x1 + 1
+                        End If
+                    Next
+                Next xb
+                ' No empty cell left and no line found means a draw.
+                If x1 = 0 Then
+                    Call Draw_Grid(-1, -1, False)
+                    Turn = 5
+                    MsgBox("Nobody wins!!!")
+                End If
+            End If
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Returns o1 if four o1 pieces start at (x1, y1) running right, up, up-right or up-left;
+    ''' otherwise returns -1.
+    ''' </summary>
+    Public Function WinPlace(ByVal x1 As Integer, ByVal y1 As Integer, ByVal o1 As Integer) As Integer
+
+        If (GetGV(x1, y1) = o1 And GetGV(x1 + 1, y1) = o1 And GetGV(x1 + 2, y1) = o1 And GetGV(x1 + 3, y1) = o1) Then
+            Return (o1)
+        End If
+        If (GetGV(x1, y1) = o1 And GetGV(x1, y1 - 1) = o1 And GetGV(x1, y1 - 2) = o1 And GetGV(x1, y1 - 3) = o1) Then
+            Return (o1)
+        End If
+        If (GetGV(x1, y1) = o1 And GetGV(x1 + 1, y1 - 1) = o1 And GetGV(x1 + 2, y1 - 2) = o1 And GetGV(x1 + 3, y1 - 3) = o1) Then
+            Return (o1)
+        End If
+        If (GetGV(x1, y1) = o1 And GetGV(x1 - 1, y1 - 1) = o1 And GetGV(x1 - 2, y1 - 2) = o1 And GetGV(x1 - 3, y1 - 3) = o1) Then
+            Return (o1)
+        End If
+        Return (-1)
+    End Function
+
+    Private Sub b_play2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Turn = 1
+        Computer = False
+        Reset_Grid()
+        Draw_Grid(-1, -1, False)
+    End Sub
+
+    Private Sub b_play1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Turn = CInt(Rnd() * 2 + 1)
+        Computer = True
+        Reset_Grid()
+        Draw_Grid(-1, -1, False)
+    End Sub
+
+    Private Sub M_Game_5x5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_5x5.Click
+        Call Restart_Game(5)
+    End Sub
+
+    Private Sub M_Game_7x7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_7x7.Click
+        Call Restart_Game(7)
+    End Sub
+
+    Private Sub M_Game_9x9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_9x9.Click
+        Call Restart_Game(9)
+    End Sub
+
+    Private Sub M_Game_12x12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_12x12.Click
+        Call Restart_Game(11)
+    End Sub
+
+    Private Sub M_Game_13x13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_13x13.Click
+        Call Restart_Game(13)
+    End Sub
+
+    Private Sub M_Game_15x15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_15x15.Click
+        Call Restart_Game(15)
+    End Sub
+End Class
