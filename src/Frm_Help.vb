@@ -1,0 +1,9 @@
+Public Class Frm_Help
+
+    Public Sub New()
+        MyBase.New()
+        'This call is required by the Windows Form Designer.
+        InitializeComponent()
+
+    End Sub
+End Class
