@@ -98,7 +98,10 @@ Public Class MRMain
         MaxX = valx
         MaxY = valx
 
+        Game_OBJ.Dispose()
+        Dim Old_Image As Image = Pic_Game.Image
         Pic_Game.Image = New Bitmap(MaxX * 40, (MaxY + 1) * 40)
+        Old_Image.Dispose()
 
         Game_OBJ = System.Drawing.Graphics.FromImage(Pic_Game.Image)
         Game_OBJ.Clear(System.Drawing.Color.White)
@@ -130,6 +133,7 @@ Public Class MRMain
         Dim xp, yp As Integer
 
         Dim Image_At As New ImageAttributes
+        Dim Turn_Pen As New Pen(Color.Red, 3)
 
         ' White becomes transparent for the overlays drawn with Image_At, so only the sprite's
         ' non-white pixels land on the board.
@@ -156,7 +160,7 @@ Public Class MRMain
             Pic_Game.Visible = True
             ' The top 40-pixel strip is the header for the player labels, the turn frame and the
             ' drop arrow. Board rows are drawn below it, at (yp + 1) * 40.
-            Game_OBJ.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.White), 0, 0, Pic_Game.Image.Width, 40)
+            Game_OBJ.FillRectangle(System.Drawing.Brushes.White, 0, 0, Pic_Game.Image.Width, 40)
             ' Source rows in p_player: y 0 is the player 1 label, y 20 the player 2 label and y 40
             ' the computer label, each 80x20.
             Game_OBJ.DrawImage(p_player.Image, New Rectangle(0, 0, 80, 20), 0, 0, 80, 20, GraphicsUnit.Pixel, Image_At)
@@ -166,10 +170,10 @@ Public Class MRMain
                 Game_OBJ.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 20, 80, 20, GraphicsUnit.Pixel, Image_At)
             End If
             If Turn = 1 Then
-                Game_OBJ.DrawRectangle(New Pen(Color.Red, 3), 0, 0, 79, 19)
+                Game_OBJ.DrawRectangle(Turn_Pen, 0, 0, 79, 19)
             End If
             If Turn = 2 Then
-                Game_OBJ.DrawRectangle(New Pen(Color.Red, 3), Pic_Game.Image.Width - 80, 0, 79, 19)
+                Game_OBJ.DrawRectangle(Turn_Pen, Pic_Game.Image.Width - 80, 0, 79, 19)
             End If
             ' xfre is the column of the last drop. Turn has already been advanced when Arrow1 is
             ' True, so the arrow is chosen by the player to move next.
@@ -185,7 +189,7 @@ Public Class MRMain
                 For xp = x1 To x2
                     Select Case GridX(xp, yp)
                         Case 0
-                            Game_OBJ.FillRectangle(New System.Drawing.SolidBrush(System.Drawing.Color.White), xp * 40, (yp + 1) * 40, 40, 40)
+                            Game_OBJ.FillRectangle(System.Drawing.Brushes.White, xp * 40, (yp + 1) * 40, 40, 40)
                         Case 1
                             Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(1, 0), GraphicsUnit.Pixel)
                         Case 2
@@ -201,6 +205,8 @@ Public Class MRMain
             Pic_Game.Visible = False
         End If
         Pic_Game.Invalidate()
+        Image_At.Dispose()
+        Turn_Pen.Dispose()
     End Sub
 
     ''' <summary>
