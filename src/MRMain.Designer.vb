@@ -37,7 +37,7 @@ Partial Class MRMain
     Friend WithEvents M_Game_7x7 As System.Windows.Forms.MenuItem
     Friend WithEvents M_Game_9x9 As System.Windows.Forms.MenuItem
     Friend WithEvents M_Game_Rows As System.Windows.Forms.MenuItem
-    Friend WithEvents M_Game_12x12 As System.Windows.Forms.MenuItem
+    Friend WithEvents M_Game_11x11 As System.Windows.Forms.MenuItem
     Friend WithEvents M_Game_15x15 As System.Windows.Forms.MenuItem
     Friend WithEvents M_Game_1Player As System.Windows.Forms.MenuItem
     Friend WithEvents M_Game_13x13 As System.Windows.Forms.MenuItem
@@ -54,7 +54,7 @@ Partial Class MRMain
         Me.M_Game_5x5 = New System.Windows.Forms.MenuItem()
         Me.M_Game_7x7 = New System.Windows.Forms.MenuItem()
         Me.M_Game_9x9 = New System.Windows.Forms.MenuItem()
-        Me.M_Game_12x12 = New System.Windows.Forms.MenuItem()
+        Me.M_Game_11x11 = New System.Windows.Forms.MenuItem()
         Me.M_Game_13x13 = New System.Windows.Forms.MenuItem()
         Me.M_Game_15x15 = New System.Windows.Forms.MenuItem()
         Me.sep2 = New System.Windows.Forms.MenuItem()
@@ -103,7 +103,7 @@ Partial Class MRMain
         Me.M_Game_Rows.MenuItems.Add(Me.M_Game_5x5)
         Me.M_Game_Rows.MenuItems.Add(Me.M_Game_7x7)
         Me.M_Game_Rows.MenuItems.Add(Me.M_Game_9x9)
-        Me.M_Game_Rows.MenuItems.Add(Me.M_Game_12x12)
+        Me.M_Game_Rows.MenuItems.Add(Me.M_Game_11x11)
         Me.M_Game_Rows.MenuItems.Add(Me.M_Game_13x13)
         Me.M_Game_Rows.MenuItems.Add(Me.M_Game_15x15)
         Me.M_Game_Rows.Text = "Rows and Columns"
@@ -120,9 +120,9 @@ Partial Class MRMain
         '
         Me.M_Game_9x9.Text = "9x9"
         '
-        'M_Game_12x12
+        'M_Game_11x11
         '
-        Me.M_Game_12x12.Text = "11x11"
+        Me.M_Game_11x11.Text = "11x11"
         '
         'M_Game_13x13
         '

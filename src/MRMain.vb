@@ -325,7 +325,7 @@ Public Class MRMain
         Return (GridX(x1, y1))
     End Function
 
-    Private Sub M_Game_New_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_1Player.Click
+    Private Sub M_Game_1Player_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_1Player.Click
 
         ' whostart alternates who opens. The first new game after load starts with Turn 2.
         If whostart Then
@@ -340,7 +340,7 @@ Public Class MRMain
         Reset_Grid()
         Draw_Grid(-1, -1, False)
     End Sub
-    Private Sub MenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_2Players.Click
+    Private Sub M_Game_2Players_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_2Players.Click
 
         If whostart Then
             Turn = 1
@@ -538,7 +538,7 @@ Public Class MRMain
         Call Restart_Game(9)
     End Sub
 
-    Private Sub M_Game_12x12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_12x12.Click
+    Private Sub M_Game_11x11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_11x11.Click
         Call Restart_Game(11)
     End Sub
 

@@ -153,7 +153,7 @@ Public Class MRMainTests
 
     <Fact>
     Public Sub RowsAndColumns_MakeABoardOfTheChosenSizeAndNoKeepsARunningGame()
-        Main.M_Game_12x12.PerformClick()
+        Main.M_Game_11x11.PerformClick()
         Assert.Equal(11, Size())
         Main.M_Game_2Players.PerformClick()
         Drop(0)
