@@ -139,19 +139,19 @@ Public Class MRMain
         ' non-white pixels land on the board.
         Image_At.SetColorKey(Color.White, Color.White)
         If (valx <> -1) Then
-            x1 = CInt(valx)
-            x2 = CInt(valx)
+            x1 = valx
+            x2 = valx
         Else
             x1 = 0
-            x2 = CInt(MaxX - 1)
+            x2 = MaxX - 1
         End If
 
         If (valy <> -1) Then
-            y1 = CInt(valy)
-            xx = CInt(valy)
+            y1 = valy
+            xx = valy
         Else
             y1 = 0
-            xx = CInt(MaxY - 1)
+            xx = MaxY - 1
         End If
         ' Turn 0 means no game has been chosen yet, so the start picture is shown instead of the
         ' board.
@@ -261,17 +261,6 @@ Public Class MRMain
         Call check_Win()
         If Computer And Turn = 2 Then
             Dim retx1 As Integer
-            Dim listx As Double
-            Dim listy As Double
-            listx = Pic_Game.Image.Width / MaxX
-            listy = Pic_Game.Image.Height / MaxY
-
-            If (listx < listy) Then
-                listy = listx
-            End If
-            If (listy < listx) Then
-                listx = listy
-            End If
 
             ' Priority: complete a computer four, block a player 1 four, extend a computer three,
             ' otherwise pick a random column.
@@ -290,7 +279,6 @@ Public Class MRMain
                 End If
             End If
 
-            Dim Xx2 As Integer = CInt(retx1 * listx)
             ' If the chosen column is full, Turn stays 2 and the next tick chooses again.
             If (GridX(retx1, 0)) = 0 Then
                 Dim xq As Integer
@@ -360,7 +348,7 @@ Public Class MRMain
     ''' because the check loop indexes the five-slot arrays up to max1.
     ''' </summary>
     Public Function Check_futurewins(ByVal o1 As Integer, ByVal max1 As Integer) As Integer
-        Dim x1, x2, Bco, Bco2 As Integer
+        Dim x1, x2, Bco As Integer
         Dim Aco(4) As Integer
         Dim Aco2(4) As Integer
         Dim xco(4) As Integer
@@ -392,26 +380,26 @@ Public Class MRMain
 
                     If GetGV(x1 + Bco, x2) = 0 Then
                         Aco2(0) = Aco2(0) + 1
-                        xco(0) = CInt(x1 + Bco)
+                        xco(0) = x1 + Bco
                         ' Yco keeps what lies below the last empty cell: a piece, or -1 below the
                         ' bottom row. A 0 means a dropped piece would fall past that cell.
-                        Yco(0) = CInt(GetGV(x1 + Bco, x2 + 1))
+                        Yco(0) = GetGV(x1 + Bco, x2 + 1)
                     End If
                     If GetGV(x1, x2 - Bco) = 0 Then
                         Aco2(1) = Aco2(1) + 1
-                        xco(1) = CInt(x1)
-                        Yco(1) = CInt(GetGV(x1, x2 - Bco + 1))
+                        xco(1) = x1
+                        Yco(1) = GetGV(x1, x2 - Bco + 1)
                     End If
 
                     If GetGV(x1 + Bco, x2 - Bco) = 0 Then
                         Aco2(2) = Aco2(2) + 1
-                        xco(2) = CInt(x1 + Bco)
-                        Yco(2) = CInt(GetGV(x1 + Bco, x2 - Bco + 1))
+                        xco(2) = x1 + Bco
+                        Yco(2) = GetGV(x1 + Bco, x2 - Bco + 1)
                     End If
                     If GetGV(x1 - Bco, x2 - Bco) = 0 Then
                         Aco2(3) = Aco2(3) + 1
-                        xco(3) = CInt(x1 - Bco)
-                        Yco(3) = CInt(GetGV(x1 - Bco, x2 - Bco + 1))
+                        xco(3) = x1 - Bco
+                        Yco(3) = GetGV(x1 - Bco, x2 - Bco + 1)
                     End If
                 Next Bco
                 For Bco = 0 To max1
@@ -435,11 +423,9 @@ Public Class MRMain
             Dim xxx As Integer
 
             xxx = -1
-            x1 = 0
             For x2 = 1 To 2
                 For xb = 0 To MaxX - 1
                     For xa = 0 To MaxY - 1
-                        x1 = x1 + 1
                         xxx = WinPlace(xb, xa, x2)
                         If xxx <> -1 Then
                             Exit For
