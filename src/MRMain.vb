@@ -10,7 +10,7 @@ Public Class MRMain
 
     End Sub
 
-    Dim Game_OBJ As System.Drawing.Graphics
+    Dim Board_Graphics As System.Drawing.Graphics
     ''' <summary>
     ''' Indices 0 to 15 cover the largest 15x15 board. Values are 0 for empty, 1 for player 1 and 2
     ''' for player 2 or the computer.
@@ -19,7 +19,7 @@ Public Class MRMain
     Dim MaxX, MaxY As Integer
     Dim Turn As Integer
     Dim Computer As Boolean
-    Dim xfre As Integer
+    Dim Last_Drop_Column As Integer
     Private Sub M_Game_Exit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles M_Game_Exit.Click
         Application.Exit()
     End Sub
@@ -77,17 +77,17 @@ Public Class MRMain
         ' One extra row of height holds the header. For example, 7x7 gives a 280x320 bitmap.
         Pic_Game.Image = New Bitmap(MaxX * 40, (MaxY + 1) * 40)
 
-        Game_OBJ = System.Drawing.Graphics.FromImage(Pic_Game.Image)
-        Game_OBJ.Clear(System.Drawing.Color.White)
+        Board_Graphics = System.Drawing.Graphics.FromImage(Pic_Game.Image)
+        Board_Graphics.Clear(System.Drawing.Color.White)
         Turn = 0
-        xfre = 0
+        Last_Drop_Column = 0
         Reset_Grid()
         Draw_Grid(-1, -1, False)
 
     End Sub
 
 
-    Public Sub Restart_Game(ByVal valx As Integer)
+    Public Sub Restart_Game(ByVal Board_Size As Integer)
         ' A confirmation is asked only once a game has been chosen. Afterwards Turn is 0, so a new
         ' 1-player or 2-player game must be picked.
         If Turn <> 0 Then
@@ -95,18 +95,18 @@ Public Class MRMain
                 Exit Sub
             End If
         End If
-        MaxX = valx
-        MaxY = valx
+        MaxX = Board_Size
+        MaxY = Board_Size
 
-        Game_OBJ.Dispose()
+        Board_Graphics.Dispose()
         Dim Old_Image As Image = Pic_Game.Image
         Pic_Game.Image = New Bitmap(MaxX * 40, (MaxY + 1) * 40)
         Old_Image.Dispose()
 
-        Game_OBJ = System.Drawing.Graphics.FromImage(Pic_Game.Image)
-        Game_OBJ.Clear(System.Drawing.Color.White)
+        Board_Graphics = System.Drawing.Graphics.FromImage(Pic_Game.Image)
+        Board_Graphics.Clear(System.Drawing.Color.White)
         Turn = 0
-        xfre = 0
+        Last_Drop_Column = 0
         Reset_Grid()
         Draw_Grid(-1, -1, False)
     End Sub
@@ -124,12 +124,12 @@ Public Class MRMain
     End Sub
 
     ''' <summary>
-    ''' Redraws the board bitmap. A valx or valy of -1 means every column or row; any other value
+    ''' Redraws the board bitmap. A Column or Row of -1 means every column or row; any other value
     ''' limits the redraw to that single column or row.
     ''' </summary>
-    Public Sub Draw_Grid(ByVal valx As Integer, ByVal valy As Integer, ByVal Arrow1 As Boolean)
+    Public Sub Draw_Grid(ByVal Column As Integer, ByVal Row As Integer, ByVal Show_Arrow As Boolean)
         Dim x1, y1 As Integer
-        Dim x2, xx As Integer
+        Dim x2, y2 As Integer
         Dim xp, yp As Integer
 
         Dim Image_At As New ImageAttributes
@@ -138,20 +138,20 @@ Public Class MRMain
         ' White becomes transparent for the overlays drawn with Image_At, so only the sprite's
         ' non-white pixels land on the board.
         Image_At.SetColorKey(Color.White, Color.White)
-        If (valx <> -1) Then
-            x1 = valx
-            x2 = valx
+        If (Column <> -1) Then
+            x1 = Column
+            x2 = Column
         Else
             x1 = 0
             x2 = MaxX - 1
         End If
 
-        If (valy <> -1) Then
-            y1 = valy
-            xx = valy
+        If (Row <> -1) Then
+            y1 = Row
+            y2 = Row
         Else
             y1 = 0
-            xx = MaxY - 1
+            y2 = MaxY - 1
         End If
         ' Turn 0 means no game has been chosen yet, so the start picture is shown instead of the
         ' board.
@@ -160,44 +160,44 @@ Public Class MRMain
             Pic_Game.Visible = True
             ' The top 40-pixel strip is the header for the player labels, the turn frame and the
             ' drop arrow. Board rows are drawn below it, at (yp + 1) * 40.
-            Game_OBJ.FillRectangle(System.Drawing.Brushes.White, 0, 0, Pic_Game.Image.Width, 40)
+            Board_Graphics.FillRectangle(System.Drawing.Brushes.White, 0, 0, Pic_Game.Image.Width, 40)
             ' Source rows in p_player: y 0 is the player 1 label, y 20 the player 2 label and y 40
             ' the computer label, each 80x20.
-            Game_OBJ.DrawImage(p_player.Image, New Rectangle(0, 0, 80, 20), 0, 0, 80, 20, GraphicsUnit.Pixel, Image_At)
+            Board_Graphics.DrawImage(p_player.Image, New Rectangle(0, 0, 80, 20), 0, 0, 80, 20, GraphicsUnit.Pixel, Image_At)
             If Computer Then
-                Game_OBJ.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 40, 80, 20, GraphicsUnit.Pixel, Image_At)
+                Board_Graphics.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 40, 80, 20, GraphicsUnit.Pixel, Image_At)
             Else
-                Game_OBJ.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 20, 80, 20, GraphicsUnit.Pixel, Image_At)
+                Board_Graphics.DrawImage(p_player.Image, New Rectangle(Pic_Game.Image.Width - 80, 0, 80, 20), 0, 20, 80, 20, GraphicsUnit.Pixel, Image_At)
             End If
             If Turn = 1 Then
-                Game_OBJ.DrawRectangle(Turn_Pen, 0, 0, 79, 19)
+                Board_Graphics.DrawRectangle(Turn_Pen, 0, 0, 79, 19)
             End If
             If Turn = 2 Then
-                Game_OBJ.DrawRectangle(Turn_Pen, Pic_Game.Image.Width - 80, 0, 79, 19)
+                Board_Graphics.DrawRectangle(Turn_Pen, Pic_Game.Image.Width - 80, 0, 79, 19)
             End If
-            ' xfre is the column of the last drop. Turn has already been advanced when Arrow1 is
-            ' True, so the arrow is chosen by the player to move next.
-            If Arrow1 = True Then
+            ' Turn has already been advanced when Show_Arrow is True, so the arrow over
+            ' Last_Drop_Column is chosen by the player to move next.
+            If Show_Arrow = True Then
                 If Turn = 2 Then
-                    Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xfre * 40, 0, 40, 40), 124, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
+                    Board_Graphics.DrawImage(p_sprite.Image, New Rectangle(Last_Drop_Column * 40, 0, 40, 40), 124, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
                 End If
                 If Turn = 1 Then
-                    Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xfre * 40, 0, 40, 40), 165, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
+                    Board_Graphics.DrawImage(p_sprite.Image, New Rectangle(Last_Drop_Column * 40, 0, 40, 40), 165, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
                 End If
             End If
-            For yp = y1 To xx
+            For yp = y1 To y2
                 For xp = x1 To x2
                     Select Case GridX(xp, yp)
                         Case 0
-                            Game_OBJ.FillRectangle(System.Drawing.Brushes.White, xp * 40, (yp + 1) * 40, 40, 40)
+                            Board_Graphics.FillRectangle(System.Drawing.Brushes.White, xp * 40, (yp + 1) * 40, 40, 40)
                         Case 1
-                            Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(1, 0), GraphicsUnit.Pixel)
+                            Board_Graphics.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(1, 0), GraphicsUnit.Pixel)
                         Case 2
-                            Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(2, 0), GraphicsUnit.Pixel)
+                            Board_Graphics.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), Sprite_ret(2, 0), GraphicsUnit.Pixel)
                     End Select
                     ' The sprite cell at source (0,0) is laid over every square, with white keyed
                     ' out.
-                    Game_OBJ.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), 0, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
+                    Board_Graphics.DrawImage(p_sprite.Image, New Rectangle(xp * 40, (yp + 1) * 40, 40, 40), 0, 0, 40, 40, GraphicsUnit.Pixel, Image_At)
                 Next xp
             Next yp
         Else
@@ -220,7 +220,7 @@ Public Class MRMain
 
     Private Sub Pic_Game_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Pic_Game.MouseDown
         If Turn > 0 And Turn < 3 Then
-            Dim xx As Integer
+            Dim Column As Integer
             Call check_Win()
 
             ' In one-player games player 2 is the computer. Clicks during its turn are ignored and
@@ -231,21 +231,21 @@ Public Class MRMain
 
             ' The image is stretched to the control, so the column comes from the control width.
             ' With width 230 and MaxX 7, a click at x 100 gives Int(100 / 32.86) = column 3.
-            xx = CInt(Int(e.X / (Pic_Game.Width / MaxX)))
+            Column = CInt(Int(e.X / (Pic_Game.Width / MaxX)))
             ' Row 0 is the top row, so a filled top cell means the column is full and the click
             ' does nothing.
-            If (GridX(xx, 0)) = 0 Then
-                Dim xq As Integer
-                Dim xec As Integer = 0
+            If (GridX(Column, 0)) = 0 Then
+                Dim Row As Integer
+                Dim Free_Row As Integer = 0
                 ' Empty cells run down from the top, so the last empty row found is the lowest
                 ' free cell, where the piece lands.
-                For xq = 0 To MaxY - 1
-                    If (GridX(xx, xq)) = 0 Then
-                        xec = xq
+                For Row = 0 To MaxY - 1
+                    If (GridX(Column, Row)) = 0 Then
+                        Free_Row = Row
                     End If
-                Next xq
-                xfre = xx
-                GridX(xx, xec) = Turn
+                Next Row
+                Last_Drop_Column = Column
+                GridX(Column, Free_Row) = Turn
                 ' Turn goes 1 to 2, and 2 to 3, which wraps back to 1.
                 Turn = Turn + 1
                 If Turn = 3 Then
@@ -260,37 +260,37 @@ Public Class MRMain
     Private Sub Tim_computer_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Tim_computer.Tick
         Call check_Win()
         If Computer And Turn = 2 Then
-            Dim retx1 As Integer
+            Dim Column As Integer
 
             ' Priority: complete a computer four, block a player 1 four, extend a computer three,
             ' otherwise pick a random column.
             If Check_futurewins(2, 4) <> -1 Then
-                retx1 = Check_futurewins(2, 4)
+                Column = Check_futurewins(2, 4)
             Else
                 If (Check_futurewins(1, 4) <> -1) Then
-                    retx1 = Check_futurewins(1, 4)
+                    Column = Check_futurewins(1, 4)
                 Else
                     If (Check_futurewins(2, 3) <> -1) Then
-                        retx1 = Check_futurewins(2, 3)
+                        Column = Check_futurewins(2, 3)
                     Else
                         ' CInt rounds, so the random column falls in 0 to MaxX - 1.
-                        retx1 = CInt(Rnd() * (MaxX - 1))
+                        Column = CInt(Rnd() * (MaxX - 1))
                     End If
                 End If
             End If
 
             ' If the chosen column is full, Turn stays 2 and the next tick chooses again.
-            If (GridX(retx1, 0)) = 0 Then
-                Dim xq As Integer
-                Dim xec As Integer = 0
+            If (GridX(Column, 0)) = 0 Then
+                Dim Row As Integer
+                Dim Free_Row As Integer = 0
 
-                For xq = 0 To MaxY - 1
-                    If (GridX(retx1, xq)) = 0 Then
-                        xec = xq
+                For Row = 0 To MaxY - 1
+                    If (GridX(Column, Row)) = 0 Then
+                        Free_Row = Row
                     End If
-                Next xq
-                xfre = retx1
-                GridX(retx1, xec) = 2
+                Next Row
+                Last_Drop_Column = Column
+                GridX(Column, Free_Row) = 2
                 Turn = 1
                 Call Draw_Grid(-1, -1, True)
             End If
