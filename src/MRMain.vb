@@ -343,73 +343,73 @@ Public Class MRMain
         Draw_Grid(-1, -1, False)
     End Sub
     ''' <summary>
-    ''' Returns the column that completes a line of max1 cells for player o1, or -1 if none is
-    ''' found. Each cell is tried as the start of a line in four directions. max1 must be at most 4,
-    ''' because the check loop indexes the five-slot arrays up to max1.
+    ''' Returns the column that completes a line of Length cells for Player, or -1 if none is
+    ''' found. Each cell is tried as the start of a line in four directions. Length must be at most
+    ''' 4, because the check loop indexes the five-slot arrays up to Length.
     ''' </summary>
-    Public Function Check_futurewins(ByVal o1 As Integer, ByVal max1 As Integer) As Integer
-        Dim x1, x2, Bco As Integer
-        Dim Aco(4) As Integer
-        Dim Aco2(4) As Integer
-        Dim xco(4) As Integer
-        Dim Yco(4) As Integer
+    Public Function Check_futurewins(ByVal Player As Integer, ByVal Length As Integer) As Integer
+        Dim x1, y1, i As Integer
+        Dim Own_Count(4) As Integer
+        Dim Empty_Count(4) As Integer
+        Dim Empty_Column(4) As Integer
+        Dim Below_Empty(4) As Integer
         Check_futurewins = -1
         For x1 = 0 To MaxX - 1
-            For x2 = 0 To MaxY - 1
-                For Bco = 0 To 4
-                    Aco(Bco) = 0
-                    Aco2(Bco) = 0
-                    xco(Bco) = -1
-                    Yco(Bco) = -1
-                Next Bco
+            For y1 = 0 To MaxY - 1
+                For i = 0 To 4
+                    Own_Count(i) = 0
+                    Empty_Count(i) = 0
+                    Empty_Column(i) = -1
+                    Below_Empty(i) = -1
+                Next i
                 ' Direction slots: 0 runs right, 1 runs up (y decreasing), 2 runs up-right and 3
                 ' runs up-left.
-                For Bco = 0 To max1 - 1
-                    If GetGV(x1 + Bco, x2) = o1 Then
-                        Aco(0) = Aco(0) + 1
+                For i = 0 To Length - 1
+                    If GetGV(x1 + i, y1) = Player Then
+                        Own_Count(0) = Own_Count(0) + 1
                     End If
-                    If GetGV(x1, x2 - Bco) = o1 Then
-                        Aco(1) = Aco(1) + 1
+                    If GetGV(x1, y1 - i) = Player Then
+                        Own_Count(1) = Own_Count(1) + 1
                     End If
-                    If GetGV(x1 + Bco, x2 - Bco) = o1 Then
-                        Aco(2) = Aco(2) + 1
+                    If GetGV(x1 + i, y1 - i) = Player Then
+                        Own_Count(2) = Own_Count(2) + 1
                     End If
-                    If GetGV(x1 - Bco, x2 - Bco) = o1 Then
-                        Aco(3) = Aco(3) + 1
-                    End If
-
-                    If GetGV(x1 + Bco, x2) = 0 Then
-                        Aco2(0) = Aco2(0) + 1
-                        xco(0) = x1 + Bco
-                        ' Yco keeps what lies below the last empty cell: a piece, or -1 below the
-                        ' bottom row. A 0 means a dropped piece would fall past that cell.
-                        Yco(0) = GetGV(x1 + Bco, x2 + 1)
-                    End If
-                    If GetGV(x1, x2 - Bco) = 0 Then
-                        Aco2(1) = Aco2(1) + 1
-                        xco(1) = x1
-                        Yco(1) = GetGV(x1, x2 - Bco + 1)
+                    If GetGV(x1 - i, y1 - i) = Player Then
+                        Own_Count(3) = Own_Count(3) + 1
                     End If
 
-                    If GetGV(x1 + Bco, x2 - Bco) = 0 Then
-                        Aco2(2) = Aco2(2) + 1
-                        xco(2) = x1 + Bco
-                        Yco(2) = GetGV(x1 + Bco, x2 - Bco + 1)
+                    If GetGV(x1 + i, y1) = 0 Then
+                        Empty_Count(0) = Empty_Count(0) + 1
+                        Empty_Column(0) = x1 + i
+                        ' Below_Empty keeps what lies below the last empty cell: a piece, or -1
+                        ' below the bottom row. A 0 means a dropped piece would fall past that cell.
+                        Below_Empty(0) = GetGV(x1 + i, y1 + 1)
                     End If
-                    If GetGV(x1 - Bco, x2 - Bco) = 0 Then
-                        Aco2(3) = Aco2(3) + 1
-                        xco(3) = x1 - Bco
-                        Yco(3) = GetGV(x1 - Bco, x2 - Bco + 1)
+                    If GetGV(x1, y1 - i) = 0 Then
+                        Empty_Count(1) = Empty_Count(1) + 1
+                        Empty_Column(1) = x1
+                        Below_Empty(1) = GetGV(x1, y1 - i + 1)
                     End If
-                Next Bco
-                For Bco = 0 To max1
-                    ' Example with max1 4: three o1 pieces and one empty cell that has support
-                    ' below it, so dropping into xco makes four.
-                    If Aco(Bco) = max1 - 1 And Aco2(Bco) = 1 And Yco(Bco) <> 0 Then
-                        Return (xco(Bco))
+
+                    If GetGV(x1 + i, y1 - i) = 0 Then
+                        Empty_Count(2) = Empty_Count(2) + 1
+                        Empty_Column(2) = x1 + i
+                        Below_Empty(2) = GetGV(x1 + i, y1 - i + 1)
                     End If
-                Next Bco
-            Next x2
+                    If GetGV(x1 - i, y1 - i) = 0 Then
+                        Empty_Count(3) = Empty_Count(3) + 1
+                        Empty_Column(3) = x1 - i
+                        Below_Empty(3) = GetGV(x1 - i, y1 - i + 1)
+                    End If
+                Next i
+                For i = 0 To Length
+                    ' Example with Length 4: three Player pieces and one empty cell that has
+                    ' support below it, so dropping into Empty_Column makes four.
+                    If Own_Count(i) = Length - 1 And Empty_Count(i) = 1 And Below_Empty(i) <> 0 Then
+                        Return (Empty_Column(i))
+                    End If
+                Next i
+            Next y1
         Next x1
     End Function
 
@@ -419,30 +419,30 @@ Public Class MRMain
     ''' </summary>
     Public Sub check_Win()
         If Turn > 0 And Turn < 3 Then
-            Dim x1, x2, xb, xa As Integer
-            Dim xxx As Integer
+            Dim Free_Cells, Player, x1, y1 As Integer
+            Dim Winner As Integer
 
-            xxx = -1
-            For x2 = 1 To 2
-                For xb = 0 To MaxX - 1
-                    For xa = 0 To MaxY - 1
-                        xxx = WinPlace(xb, xa, x2)
-                        If xxx <> -1 Then
+            Winner = -1
+            For Player = 1 To 2
+                For x1 = 0 To MaxX - 1
+                    For y1 = 0 To MaxY - 1
+                        Winner = WinPlace(x1, y1, Player)
+                        If Winner <> -1 Then
                             Exit For
                         End If
                     Next
-                    If xxx <> -1 Then
+                    If Winner <> -1 Then
                         Exit For
                     End If
-                Next xb
-                If xxx <> -1 Then
+                Next x1
+                If Winner <> -1 Then
                     Exit For
                 End If
-            Next x2
-            If xxx <> -1 Then
+            Next Player
+            If Winner <> -1 Then
                 Turn = 5
                 If Computer Then
-                    If xxx = 1 Then
+                    If Winner = 1 Then
                         Call Draw_Grid(-1, -1, False)
                         MsgBox(" You Win!!!!")
                     Else
@@ -450,7 +450,7 @@ Public Class MRMain
                         MsgBox(" The computer wins!!!!")
                     End If
                 Else
-                    If xxx = 1 Then
+                    If Winner = 1 Then
                         Call Draw_Grid(-1, -1, False)
                         MsgBox("Player 1 wins!!!!")
                     Else
@@ -459,16 +459,16 @@ Public Class MRMain
                     End If
                 End If
             Else
-                x1 = 0
-                For xb = 0 To MaxX - 1
-                    For xa = 0 To MaxY - 1
-                        If (GridX(xb, xa) = 0) Then
-                            x1 = x1 + 1
+                Free_Cells = 0
+                For x1 = 0 To MaxX - 1
+                    For y1 = 0 To MaxY - 1
+                        If (GridX(x1, y1) = 0) Then
+                            Free_Cells = Free_Cells + 1
                         End If
                     Next
-                Next xb
+                Next x1
                 ' No empty cell left and no line found means a draw.
-                If x1 = 0 Then
+                If Free_Cells = 0 Then
                     Call Draw_Grid(-1, -1, False)
                     Turn = 5
                     MsgBox("Nobody wins!!!")
@@ -478,22 +478,22 @@ Public Class MRMain
     End Sub
 
     ''' <summary>
-    ''' Returns o1 if four o1 pieces start at (x1, y1) running right, up, up-right or up-left;
-    ''' otherwise returns -1.
+    ''' Returns Player if four Player pieces start at (x1, y1) running right, up, up-right or
+    ''' up-left; otherwise returns -1.
     ''' </summary>
-    Public Function WinPlace(ByVal x1 As Integer, ByVal y1 As Integer, ByVal o1 As Integer) As Integer
+    Public Function WinPlace(ByVal x1 As Integer, ByVal y1 As Integer, ByVal Player As Integer) As Integer
 
-        If (GetGV(x1, y1) = o1 And GetGV(x1 + 1, y1) = o1 And GetGV(x1 + 2, y1) = o1 And GetGV(x1 + 3, y1) = o1) Then
-            Return (o1)
+        If (GetGV(x1, y1) = Player And GetGV(x1 + 1, y1) = Player And GetGV(x1 + 2, y1) = Player And GetGV(x1 + 3, y1) = Player) Then
+            Return (Player)
         End If
-        If (GetGV(x1, y1) = o1 And GetGV(x1, y1 - 1) = o1 And GetGV(x1, y1 - 2) = o1 And GetGV(x1, y1 - 3) = o1) Then
-            Return (o1)
+        If (GetGV(x1, y1) = Player And GetGV(x1, y1 - 1) = Player And GetGV(x1, y1 - 2) = Player And GetGV(x1, y1 - 3) = Player) Then
+            Return (Player)
         End If
-        If (GetGV(x1, y1) = o1 And GetGV(x1 + 1, y1 - 1) = o1 And GetGV(x1 + 2, y1 - 2) = o1 And GetGV(x1 + 3, y1 - 3) = o1) Then
-            Return (o1)
+        If (GetGV(x1, y1) = Player And GetGV(x1 + 1, y1 - 1) = Player And GetGV(x1 + 2, y1 - 2) = Player And GetGV(x1 + 3, y1 - 3) = Player) Then
+            Return (Player)
         End If
-        If (GetGV(x1, y1) = o1 And GetGV(x1 - 1, y1 - 1) = o1 And GetGV(x1 - 2, y1 - 2) = o1 And GetGV(x1 - 3, y1 - 3) = o1) Then
-            Return (o1)
+        If (GetGV(x1, y1) = Player And GetGV(x1 - 1, y1 - 1) = Player And GetGV(x1 - 2, y1 - 2) = Player And GetGV(x1 - 3, y1 - 3) = Player) Then
+            Return (Player)
         End If
         Return (-1)
     End Function
